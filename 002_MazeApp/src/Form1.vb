@@ -608,7 +608,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub pnlExerciseNumberColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub pnlExerciseNumberColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pnlExerciseNumberColor.Click
         Dim colorDlg As New ColorDialog
 
         colorDlg.Color = _currParam.ExerciseData.NumberColor
@@ -652,7 +652,7 @@ Partial Public Class Form1
         ValueChanged(False)
     End Sub
 
-    Private Sub btnExerciseSolutionFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnExerciseSolutionFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExerciseSolutionFont.Click
         Dim fontDlg As New FontDialog
 
         fontDlg.Font = _currParam.ExerciseData.SolutionFont
@@ -1108,6 +1108,7 @@ Partial Public Class Form1
 
     Private Sub tsbWho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbWho.Click
         Dim boxWho As New AboutBox1
+        boxWho.ShowDialog(Me)
     End Sub
 
 #End Region

@@ -440,7 +440,7 @@ Public Class MazeItemData
             _drawExerciseParam = value
         End Set
     End Property
-    Private _drawSolutionParam As New MazeControlDrawData
+    Private _drawSolutionParam As New MazeControlDrawData With {.ShowSolution = True}
     Public Property SolutionData() As MazeControlDrawData
         Get
             Return _drawSolutionParam

@@ -207,6 +207,8 @@ Partial Class PageSetupDlg
         Me.nudMazeTop.Name = "nudMazeTop"
         Me.nudMazeTop.Size = New System.Drawing.Size(49, 20)
         Me.nudMazeTop.TabIndex = 16
+        AddHandler Me.nudMazeTop.Leave, New System.EventHandler(AddressOf Me.FocusLeave)
+        AddHandler Me.nudMazeTop.Enter, New System.EventHandler(AddressOf Me.FocusEnter)
         '
         'label6
         '
@@ -223,6 +225,8 @@ Partial Class PageSetupDlg
         Me.nudMazeVertical.Name = "nudMazeVertical"
         Me.nudMazeVertical.Size = New System.Drawing.Size(49, 20)
         Me.nudMazeVertical.TabIndex = 18
+        AddHandler Me.nudMazeVertical.Leave, New System.EventHandler(AddressOf Me.FocusLeave)
+        AddHandler Me.nudMazeVertical.Enter, New System.EventHandler(AddressOf Me.FocusEnter)
         '
         'label7
         '
@@ -239,6 +243,8 @@ Partial Class PageSetupDlg
         Me.nudMazeHorizontal.Name = "nudMazeHorizontal"
         Me.nudMazeHorizontal.Size = New System.Drawing.Size(49, 20)
         Me.nudMazeHorizontal.TabIndex = 20
+        AddHandler Me.nudMazeHorizontal.Leave, New System.EventHandler(AddressOf Me.FocusLeave)
+        AddHandler Me.nudMazeHorizontal.Enter, New System.EventHandler(AddressOf Me.FocusEnter)
         '
         'PageSetupDlg
         '

@@ -9,7 +9,7 @@ Public Class PageSetupDlg
     End Sub
 
     Private Sub PageSetupDlg_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        _bmpImage = My.Resources.PageSetupImages
+        _bmpImage = My.Resources.Resources.PageSetupImages
         ' Fuchsia pixels become transparent so the panel background shows through.
         _bmpImage.MakeTransparent(Color.Fuchsia)
 

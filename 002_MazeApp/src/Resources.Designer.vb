@@ -4,6 +4,8 @@ Option Explicit On
 Imports System
 
 
+Namespace My.Resources
+
 '''<summary>
 '''  Une classe de ressource fortement typée destinée, entre autres, à la consultation des chaînes localisées.
 '''</summary>
@@ -440,3 +442,5 @@ Friend Class Resources
         End Get
     End Property
 End Class
+
+End Namespace

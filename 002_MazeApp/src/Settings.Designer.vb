@@ -115,7 +115,7 @@ End Sub
     
     <Global.System.Configuration.UserScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("690")>  _
     Public Property WindowSizeWidth() As Integer
         Get
             Return CType(Me("WindowSizeWidth"),Integer)
@@ -127,7 +127,7 @@ End Sub
     
     <Global.System.Configuration.UserScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("687")>  _
     Public Property WindowSizeHeight() As Integer
         Get
             Return CType(Me("WindowSizeHeight"),Integer)
