@@ -90,7 +90,7 @@ Partial Class RtfEditor
         Me.toolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbSave, Me.tsbCancel, Me.toolStripSeparator1, Me.tsbCut, Me.tsbCopy, Me.tsbPaste, Me.tsbDelete, Me.toolStripSeparator2, Me.tsbBold, Me.tsbItalic, Me.tsbUnderline, Me.tsbStrikeout, Me.toolStripSeparator3, Me.tsbFont, Me.tsbTextColor, Me.tsbTextBackColor, Me.toolStripSeparator4, Me.tsbAlignLeft, Me.tsbAlignCenter, Me.tsbAlignRight, Me.toolStripSeparator5, Me.tsbInsertDateShort, Me.tsbInsertDateLong, Me.tsbInsertTimeShort, Me.tsbInsertTimeLong, Me.tsbInsertPage, Me.tsbInsertID, Me.tsbInsertSolutionText})
         Me.toolStrip1.Location = New System.Drawing.Point(3, 0)
         Me.toolStrip1.Name = "toolStrip1"
-        Me.toolStrip1.Size = New System.Drawing.Size(571, 25)
+        Me.toolStrip1.Size = New System.Drawing.Size(620, 25)
         Me.toolStrip1.TabIndex = 0
         '
         'tsbSave

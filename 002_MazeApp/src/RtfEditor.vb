@@ -14,7 +14,29 @@ Public Partial Class RtfEditor
     ' Le texte enrichi est extrait du conteneur / affecté à la sélection du conteneur
     Public Property RichText() As String
         Get
-            Return Me.richTextBox.Rtf
+            ' Mono's Rtf leaves out the paragraphs' alignment, so each paragraph's own is put
+            ' back: after "\pard" for the first, after the "\par" that ends the one before for
+            ' the others.
+            Dim strEnd As String = "\par" & Environment.NewLine
+            Dim parts() As String = Me.richTextBox.Rtf.Split(New String() {strEnd}, StringSplitOptions.None)
+            Dim lines() As String = Me.richTextBox.Text.Split(ControlChars.Lf)
+            Dim iSelStart As Integer = Me.richTextBox.SelectionStart
+            Dim iSelLength As Integer = Me.richTextBox.SelectionLength
+            Dim iLineStart As Integer = 0
+            For idx As Integer = 0 To Math.Min(parts.Length, lines.Length) - 1
+                Me.richTextBox.Select(iLineStart, 0)
+                Dim strAlign As String = "\ql "
+                If Me.richTextBox.SelectionAlignment = HorizontalAlignment.Center Then strAlign = "\qc "
+                If Me.richTextBox.SelectionAlignment = HorizontalAlignment.Right Then strAlign = "\qr "
+                If idx = 0 Then
+                    parts(0) = parts(0).Insert(parts(0).IndexOf("\pard") + 5, strAlign)
+                Else
+                    parts(idx) = strAlign & parts(idx)
+                End If
+                iLineStart += lines(idx).Length + 1
+            Next
+            Me.richTextBox.Select(iSelStart, iSelLength)
+            Return String.Join(strEnd, parts)
         End Get
         Set(ByVal value As String)
             ' The value is inserted at the current selection, replacing it, rather than
