@@ -144,14 +144,11 @@ namespace CarreControl
 		public void Draw(Graphics grph, int x, int y)
 		{
 			int iWidth = _genData.CarreWidth;
-			StringFormat format = new StringFormat();
-			format.Alignment = StringAlignment.Center;
-			format.LineAlignment = StringAlignment.Center;
 
 			if (DrawData.ShowCible)
 			{
 				using (Brush brush = new SolidBrush(DrawData.CibleColor))
-					grph.DrawString(Cible.ToString(), DrawData.CibleFont, brush, new Rectangle(x, y, iWidth * _iCellSize, _iCellSize), format);
+					DrawCentred(grph, Cible.ToString(), DrawData.CibleFont, brush, new Rectangle(x, y, iWidth * _iCellSize, _iCellSize));
 			}
 
 			using (Brush brushNumber = new SolidBrush(DrawData.NumberColor), brushSolution = new SolidBrush(DrawData.SolutionColor))
@@ -160,9 +157,9 @@ namespace CarreControl
 				{
 					Rectangle rect = new Rectangle(x + idx % 3 * _iCellSize, y + (idx / 3 + 1) * _iCellSize, _iCellSize, _iCellSize);
 					if (Given[idx] && DrawData.ShowNumbers)
-						grph.DrawString(Numbers[idx].ToString(), DrawData.NumberFont, brushNumber, rect, format);
+						DrawCentred(grph, Numbers[idx].ToString(), DrawData.NumberFont, brushNumber, rect);
 					else if (!Given[idx] && DrawData.ShowSolution)
-						grph.DrawString(Numbers[idx].ToString(), DrawData.SolutionFont, brushSolution, rect, format);
+						DrawCentred(grph, Numbers[idx].ToString(), DrawData.SolutionFont, brushSolution, rect);
 				}
 			}
 
@@ -177,8 +174,18 @@ namespace CarreControl
 					}
 				}
 			}
-			format.Dispose();
 
 		}// end Draw(Graphics, int, int)
+
+		/// <summary>
+		/// Draws str centred in rect. It is placed at a point rather than laid out in rect, since
+		/// Mono's printing draws no text laid out in a rectangle.
+		/// </summary>
+		private static void DrawCentred(Graphics grph, string str, Font font, Brush brush, Rectangle rect)
+		{
+			SizeF size = grph.MeasureString(str, font);
+			grph.DrawString(str, font, brush, rect.X + (rect.Width - size.Width) / 2, rect.Y + (rect.Height - size.Height) / 2);
+
+		}// end DrawCentred(Graphics, string, Font, Brush, Rectangle)
 	};// end class MazeUserControl
 }//end namespace CarreControl

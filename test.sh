@@ -1,0 +1,15 @@
+#!/usr/bin/env bash
+# Builds both parts and runs all their tests under Mono, inside Xvfb where there is no display.
+set -uo pipefail
+cd "$(dirname "$0")"
+dotnet build 001_CarreControl/test -nologo -v q || exit 1
+dotnet build 002_MazeApp/test -nologo -v q || exit 1
+packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
+display=(); [ -n "${DISPLAY:-}" ] || display=(xvfb-run -a)
+out=$("${display[@]}" mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+  001_CarreControl/test/bin/Debug/net48/CarreControl.Tests.dll 002_MazeApp/test/bin/Debug/net48/MazeApp.Tests.dll -parallel none 2>&1)
+status=$?
+echo "$out"
+# GRAND TOTAL: total, errors, failed, skipped
+echo "$out" | awk '/GRAND TOTAL:/ { print "tests: " $3 - $4 - $5 - $6 " passed, " $4 + $5 " failed" }'
+exit $status
