@@ -22,11 +22,10 @@ namespace CarreControl
 		};
 
 		private MazeControlGenerationData _genData;
-		private int _iCellSize = 30;
 
-		internal int Cible;							/// the target every line adds up to
-		internal int[] Numbers = new int[9];		/// the square's numbers, row by row
-		internal bool[] Given = new bool[9];		/// the cells printed on the exercise
+		internal int Cible;				/// the target every line adds up to
+		internal int[] Numbers;			/// the square's numbers, row by row
+		internal bool[] Given;			/// the cells printed on the exercise
 
 		/// Parameterized constructor:
 		/// \param MazeControlGenerationData genData	settings the square is generated from
@@ -40,11 +39,7 @@ namespace CarreControl
 		/// <summary>
 		/// Width and height of a cell; RecalcSize must run after a change.
 		/// </summary>
-		public int CellSize
-		{
-			get { return _iCellSize; }
-			set { _iCellSize = value; }
-		}
+		public int CellSize { get; set; } = 30;
 
 		/// <summary>
 		/// What Draw shows, and in which fonts and colours.
@@ -57,7 +52,7 @@ namespace CarreControl
 		/// </summary>
 		public void RecalcSize()
 		{
-			Size = new Size(_genData.CarreWidth * _iCellSize, (_genData.CarreWidth + 1) * _iCellSize);
+			Size = new Size(_genData.CarreWidth * CellSize, (_genData.CarreWidth + 1) * CellSize);
 
 		}// end RecalcSize()
 
@@ -125,10 +120,10 @@ namespace CarreControl
 				boChanged = false;
 				foreach (int[] line in _lines)
 				{
-					int iUnknown = Array.FindAll(line, idx => !known[idx]).Length;
-					if (iUnknown == 1)
+					int[] unknown = Array.FindAll(line, idx => !known[idx]);
+					if (unknown.Length == 1)
 					{
-						known[Array.Find(line, idx => !known[idx])] = true;
+						known[unknown[0]] = true;
 						boChanged = true;
 					}
 				}
@@ -148,14 +143,14 @@ namespace CarreControl
 			if (DrawData.ShowCible)
 			{
 				using (Brush brush = new SolidBrush(DrawData.CibleColor))
-					DrawCentred(grph, Cible.ToString(), DrawData.CibleFont, brush, new Rectangle(x, y, iWidth * _iCellSize, _iCellSize));
+					DrawCentred(grph, Cible.ToString(), DrawData.CibleFont, brush, new Rectangle(x, y, iWidth * CellSize, CellSize));
 			}
 
 			using (Brush brushNumber = new SolidBrush(DrawData.NumberColor), brushSolution = new SolidBrush(DrawData.SolutionColor))
 			{
 				for (int idx = 0; idx < Numbers.Length; idx++)
 				{
-					Rectangle rect = new Rectangle(x + idx % 3 * _iCellSize, y + (idx / 3 + 1) * _iCellSize, _iCellSize, _iCellSize);
+					Rectangle rect = new Rectangle(x + idx % 3 * CellSize, y + (idx / 3 + 1) * CellSize, CellSize, CellSize);
 					if (Given[idx] && DrawData.ShowNumbers)
 						DrawCentred(grph, Numbers[idx].ToString(), DrawData.NumberFont, brushNumber, rect);
 					else if (!Given[idx] && DrawData.ShowSolution)
@@ -169,8 +164,8 @@ namespace CarreControl
 				{
 					for (int i = 0; i <= iWidth; i++)
 					{
-						grph.DrawLine(pen, x + i * _iCellSize, y + _iCellSize, x + i * _iCellSize, y + (iWidth + 1) * _iCellSize);
-						grph.DrawLine(pen, x, y + (i + 1) * _iCellSize, x + iWidth * _iCellSize, y + (i + 1) * _iCellSize);
+						grph.DrawLine(pen, x + i * CellSize, y + CellSize, x + i * CellSize, y + (iWidth + 1) * CellSize);
+						grph.DrawLine(pen, x, y + (i + 1) * CellSize, x + iWidth * CellSize, y + (i + 1) * CellSize);
 					}
 				}
 			}

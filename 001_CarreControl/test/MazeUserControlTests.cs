@@ -116,7 +116,7 @@ namespace CarreControl
 			Assert.Equal(boCible, Enumerable.Range(0, 3).Any(col => inkIn(col, 0, red)));
 			Assert.Equal(boNumbers, Enumerable.Range(0, 9).Where(idx => square.Given[idx]).All(idx => cellHas(idx, green)));
 			Assert.Equal(boSolution, Enumerable.Range(0, 9).Where(idx => !square.Given[idx]).All(idx => cellHas(idx, blue)));
-			Assert.False(Enumerable.Range(0, 9).Any(idx => cellHas(idx, square.Given[idx] ? (Func<Color, bool>)blue : green)));
+			Assert.DoesNotContain(Enumerable.Range(0, 9), idx => cellHas(idx, square.Given[idx] ? blue : green));
 			// The grid: a line between the first two columns, and the top of the grid.
 			Assert.Equal(boWalls, bmp.GetPixel(40, 100).GetBrightness() < 0.2 && bmp.GetPixel(60, 40).GetBrightness() < 0.2);
 		}

@@ -26,35 +26,35 @@ Public Class RichTextBoxPrintCtrl
             Dim lineHeight As Single = SelectionFont.GetHeight(grph)
 
             ' Cut the line into runs of one font and one colour.
-            Dim runs As New List(Of KeyValuePair(Of String, Font))
+            Dim texts As New List(Of String)
+            Dim fonts As New List(Of Font)
             Dim colors As New List(Of Color)
             For idx As Integer = 0 To strLine.Length - 1
                 [Select](iLineStart + idx, 1)
-                If runs.Count > 0 AndAlso runs(runs.Count - 1).Value.Equals(SelectionFont) AndAlso colors(colors.Count - 1) = SelectionColor Then
-                    runs(runs.Count - 1) = New KeyValuePair(Of String, Font)(runs(runs.Count - 1).Key & strLine(idx), SelectionFont)
+                If texts.Count > 0 AndAlso fonts(fonts.Count - 1).Equals(SelectionFont) AndAlso colors(colors.Count - 1) = SelectionColor Then
+                    texts(texts.Count - 1) &= strLine(idx)
                 Else
-                    runs.Add(New KeyValuePair(Of String, Font)(strLine(idx), SelectionFont))
+                    texts.Add(strLine(idx))
+                    fonts.Add(SelectionFont)
                     colors.Add(SelectionColor)
                 End If
             Next
 
-            Dim lineWidth As Single = 0
-            For Each run As KeyValuePair(Of String, Font) In runs
-                lineWidth += grph.MeasureString(run.Key, run.Value, PointF.Empty, format).Width
-                lineHeight = Math.Max(lineHeight, run.Value.GetHeight(grph))
+            Dim widths() As Single = texts.Select(Function(str, iRun) grph.MeasureString(str, fonts(iRun), PointF.Empty, format).Width).ToArray()
+            For Each font As Font In fonts
+                lineHeight = Math.Max(lineHeight, font.GetHeight(grph))
             Next
             Dim x As Single = rect.X
             If alignment = HorizontalAlignment.Center Then
-                x += (rect.Width - lineWidth) / 2
+                x += (rect.Width - widths.Sum()) / 2
             ElseIf alignment = HorizontalAlignment.Right Then
-                x += rect.Width - lineWidth
+                x += rect.Width - widths.Sum()
             End If
-
-            For iRun As Integer = 0 To runs.Count - 1
+            For iRun As Integer = 0 To texts.Count - 1
                 Using brush As New SolidBrush(colors(iRun))
-                    grph.DrawString(runs(iRun).Key, runs(iRun).Value, brush, x, y, format)
+                    grph.DrawString(texts(iRun), fonts(iRun), brush, x, y, format)
                 End Using
-                x += grph.MeasureString(runs(iRun).Key, runs(iRun).Value, PointF.Empty, format).Width
+                x += widths(iRun)
             Next
             y += lineHeight
             iLineStart += strLine.Length + 1
