@@ -1019,6 +1019,7 @@ Partial Class Form1
         Me.tsTbxPreviewPage.Name = "tsTbxPreviewPage"
         Me.tsTbxPreviewPage.ReadOnly = True
         Me.tsTbxPreviewPage.Size = New System.Drawing.Size(25, 25)
+        Me.tsTbxPreviewPage.Text = "1"
         Me.tsTbxPreviewPage.ToolTipText = "Première page visible"
         '
         'tsbPreviewPagePlus

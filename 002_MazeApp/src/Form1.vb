@@ -162,9 +162,9 @@ Partial Public Class Form1
 
         nudMazeCount.Value = _currParam.Count
         nudMazeWidth.Value = _currParam.GenerationData.CarreWidth
-        ' The min and max handlers check their range before ValueChanged, so the check still runs
-        ' while _boInitilizing is set. Values outside the controls' Minimum and Maximum make the
-        ' assignment throw.
+        ' The min and max handlers skip their range check while _boInitilizing is set, so each item
+        ' keeps its own range whatever the other control still shows. Values outside the controls'
+        ' Minimum and Maximum make the assignment throw.
         nudNumMin.Value = _currParam.GenerationData.NumberMin
         nudNumMax.Value = _currParam.GenerationData.NumberMax
         nudCellSize.Value = _currParam.ExerciseData.CellSize
@@ -472,13 +472,13 @@ Partial Public Class Form1
         Dim selIdx As Integer = lbxMaze.SelectedIndex
         If lbxMaze.Items.Count > 1 AndAlso selIdx >= 0 Then
             _boInitilizing = True
-            ' The selection moves to a neighbour before removal so _currParam never points at the
+            ' The selection moves to a neighbour after removal so _currParam never points at the
             ' deleted item: the previous one, or the next one when the first is deleted. Example:
-            ' deleting index 0 selects 1, which becomes index 0 after removal.
-            lbxMaze.SelectedIndex = selIdx + If(selIdx > 0, -1, 1)
+            ' deleting index 0 selects the former index 1, which is index 0 after removal.
             lbxMaze.Items.RemoveAt(selIdx)
             ' The same index is removed from MazeList, which stays aligned with lbxMaze.
             _mazeParam.MazeList.RemoveAt(selIdx)
+            lbxMaze.SelectedIndex = selIdx + If(selIdx > 0, -1, 0)
             HandleMazeListButtons()
             _boInitilizing = False
             ValueChanged(False)
@@ -562,7 +562,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub nudNumMax_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If (nudNumMax.Value <= nudNumMin.Value) Then
+        If Not _boInitilizing AndAlso nudNumMax.Value <= nudNumMin.Value Then
             MessageBox.Show("La valeur maximale doit être supérieure à la valeur minimale.", "Valeur invalide ", MessageBoxButtons.OK)
             ' Writing nudNumMax.Value re-enters this handler with a value that now passes the
             ' check.
@@ -573,7 +573,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub nudNumMin_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If (nudNumMin.Value >= nudNumMax.Value) Then
+        If Not _boInitilizing AndAlso nudNumMin.Value >= nudNumMax.Value Then
             MessageBox.Show("La valeur minimale doit être inférieure à la valeur maximale.", "Valeur invalide ", MessageBoxButtons.OK)
             ' Writing nudNumMin.Value re-enters this handler with a value that now passes the
             ' check.
@@ -789,7 +789,12 @@ Partial Public Class Form1
         prntDlg.ShowNetwork = True
         prntDlg.AllowPrintToFile = False
         If prntDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ' Mono's preview and print dialog leave their own controllers on the shared document, so
+            ' printing sets the one that sends the pages to the printer, then leaves a plain one
+            ' that Mono's next preview replaces with its own.
+            _prnDoc.PrintController = New PrintControllerWithStatusDialog(New Printing.StandardPrintController())
             _prnDoc.Print()
+            _prnDoc.PrintController = New Printing.StandardPrintController()
         End If
     End Sub
 
@@ -820,7 +825,8 @@ Partial Public Class Form1
         _strPrintDateLong = String.Format("{0:D}", dtPrint)
         _strPrintTimeShort = String.Format("{0:t}", dtPrint)
         _strPrintTimeLong = String.Format("{0:T}", dtPrint)
-        If ev.PrintAction = Drawing.Printing.PrintAction.PrintToPrinter Then
+        ' The controller tells preview from printing; Mono leaves ev.PrintAction at PrintToFile.
+        If Not _prnDoc.PrintController.IsPreview Then
             ' Identity stays in 1000..9999: the stored counter is incremented, taken modulo 10000
             ' and raised to at least 1000. Example: 1234 gives 1235, 9999 gives 0 and then 1000.
             ' The result is written back so the next printed job continues from it.
@@ -850,7 +856,7 @@ Partial Public Class Form1
                     ' The mark is drawn only in preview, on the first square of the selected item.
                     ' NewRow applies only to an item's first square. With ShowNumbers the label
                     ' gets the 1-based square number, e.g. "Carré 2".
-                    _listPrint.Add(New MazePrintData(theControl, If(iDraw = 0, theMaze.ExerciseData, theMaze.SolutionData), ev.PrintAction = Drawing.Printing.PrintAction.PrintToPreview AndAlso My.Settings.MarkCurrentMaze AndAlso idx = lbxMaze.SelectedIndex AndAlso mdx = 0, mdx = 0 AndAlso theMaze.NewRow, theMaze.Name & If(Not _mazeParam.Layout.Label.ShowNumbers, "", " " & (mdx + 1).ToString())))
+                    _listPrint.Add(New MazePrintData(theControl, If(iDraw = 0, theMaze.ExerciseData, theMaze.SolutionData), _prnDoc.PrintController.IsPreview AndAlso My.Settings.MarkCurrentMaze AndAlso idx = lbxMaze.SelectedIndex AndAlso mdx = 0, mdx = 0 AndAlso theMaze.NewRow, theMaze.Name & If(Not _mazeParam.Layout.Label.ShowNumbers, "", " " & (mdx + 1).ToString())))
                 Next
             Next
         Next
@@ -1085,8 +1091,6 @@ Partial Public Class Form1
         theControl.Draw(grph, 0, 0)
         Clipboard.SetImage(bmpImage)
         grph.Dispose()
-
-        bmpImage.Dispose()
     End Sub
 
     Private Sub tsbSolutionMazeToClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSolutionMazeToClipboard.Click
@@ -1099,7 +1103,6 @@ Partial Public Class Form1
         theControl.Draw(grph, 0, 0)
         Clipboard.SetImage(bmpImage)
         grph.Dispose()
-        bmpImage.Dispose()
     End Sub
 
 #End Region

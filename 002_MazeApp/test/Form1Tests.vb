@@ -172,6 +172,62 @@ Public Class Form1Tests
             Assert.NotNull(DialogOf(Sub() frm.nudNumMin.Value = 75))
             Assert.Equal({59, 60}, {item.GenerationData.NumberMin, item.GenerationData.NumberMax})
             Assert.All(item.MazeControls, Sub(square) Assert.Equal(60, square.Cible))
+
+            ' Selecting an item shows its own range, whatever the other item's, with no message.
+            DialogOf(AddressOf frm.btnMazeNew.PerformClick, Sub(dlg) dlg.AcceptButton.PerformClick())
+            Dim other As MazeItemData = CType(frm.lbxMaze.SelectedItem, MazeItemData)
+            frm.nudNumMax.Value = 30
+            frm.nudNumMin.Value = 24
+            Assert.Null(DialogOf(Sub() frm.lbxMaze.SelectedIndex = 0))
+            Assert.Null(DialogOf(Sub() frm.lbxMaze.SelectedIndex = 1))
+            Assert.Equal({59, 60, 24, 30}, {item.GenerationData.NumberMin, item.GenerationData.NumberMax, other.GenerationData.NumberMin, other.GenerationData.NumberMax})
+            Assert.Equal({24D, 30D}, {frm.nudNumMin.Value, frm.nudNumMax.Value})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AfterADeleteThePanelEditsTheSelectedItem()
+        Using frm As Form1 = OpenMainWindow()
+            DialogOf(AddressOf frm.btnMazeNew.PerformClick, Sub(dlg) dlg.AcceptButton.PerformClick())
+            DialogOf(AddressOf frm.btnMazeNew.PerformClick, Sub(dlg) dlg.AcceptButton.PerformClick())
+            ' Deleting the first item selects the next one, deleting the last the one before it.
+            For Each iDelete As Integer In {0, 1}
+                frm.lbxMaze.SelectedIndex = iDelete
+                frm.btnMazeDelete.PerformClick()
+                Dim selected As MazeItemData = CType(frm.lbxMaze.SelectedItem, MazeItemData)
+                Assert.Equal("Carré 2", selected.Name)
+                Assert.Equal(selected.Count, CInt(frm.nudMazeCount.Value))
+                frm.nudMazeCount.Value += 1
+                Assert.Equal(CInt(frm.nudMazeCount.Value), selected.MazeControls.Count)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintSendsThePagesToThePrinterWithTheNextIdentity()
+        Dim strPdfDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim countPdfs As Func(Of Integer) = Function() If(Directory.Exists(strPdfDir), Directory.GetFiles(strPdfDir, "*.pdf").Length, 0)
+        Using frm As Form1 = OpenMainWindow()
+            Dim prnDoc As PrintDocument = CType(PrivateField(frm, "_prnDoc"), PrintDocument)
+            ' The preview has run, and uses up no identity number.
+            Assert.Equal("carré 1234", prnDoc.DocumentName)
+            Dim iIdentity As Integer = MazeApp.Settings.Default.LastIdentity
+            Dim iPdfs As Integer = countPdfs()
+            For Each iNext As Integer In {iIdentity + 1, iIdentity + 2}
+                Assert.NotNull(DialogOf(AddressOf frm.tsbPrint.PerformClick, Sub(dlg) dlg.AcceptButton.PerformClick()))
+                Assert.Equal("carré " & iNext, prnDoc.DocumentName)
+                Assert.Equal(iNext, MazeApp.Settings.Default.LastIdentity)
+            Next
+            Dim watch As Stopwatch = Stopwatch.StartNew()
+            While countPdfs() < iPdfs + 2 AndAlso watch.Elapsed.TotalSeconds < 30
+                Threading.Thread.Sleep(200)
+            End While
+            Assert.Equal(iPdfs + 2, countPdfs())
+
+            frm.tsbGenerateMazeAll.PerformClick()
+            CType(PrivateField(frm, "printPreviewControl1"), Control).Refresh()
+            Assert.Equal("carré 1234", prnDoc.DocumentName)
+            Assert.Equal(iIdentity + 2, MazeApp.Settings.Default.LastIdentity)
         End Using
     End Sub
 
@@ -182,10 +238,13 @@ Public Class Form1Tests
             layout.Header = "{\rtf1\ansi{\fonttbl{\f0 Arial;}}\pard\qc\f0\fs40 Page %PageNr% \b %Identity%\b0  %Solution%\par}"
             layout.Footer = "{\rtf1\ansi{\fonttbl{\f0 Arial;}}\pard\f0\fs40 %PageNr%\par}"
             Dim prnDoc As PrintDocument = CType(PrivateField(frm, "_prnDoc"), PrintDocument)
-            Dim controller As New PreviewPrintController
-            prnDoc.PrintController = controller
-            prnDoc.Print()
-            Dim pages() As Bitmap = controller.GetPreviewPageInfo().Select(Function(page) CType(page.Image, Bitmap)).ToArray()
+            Dim preview As Func(Of Bitmap()) = Function()
+                                                  Dim controller As New PreviewPrintController
+                                                  prnDoc.PrintController = controller
+                                                  prnDoc.Print()
+                                                  Return controller.GetPreviewPageInfo().Select(Function(page) CType(page.Image, Bitmap)).ToArray()
+                                              End Function
+            Dim pages() As Bitmap = preview()
 
             ' Hundredths of an inch are pixels here. The header is centred between the margins,
             ' and "Solution" makes it wider on the solution page only; the footer stays in its
@@ -207,6 +266,16 @@ Public Class Form1Tests
             Dim yTop As Integer = ps.MazeTop100Inch + layout.Label.Font.Height + square.CellSize
             Dim cellsWithInk = pages.Select(Function(page) Enumerable.Range(0, 9).Count(Function(idx) InkSpan(page, New Rectangle(ps.Left100Inch + (idx Mod 3) * square.CellSize + 3, yTop + (idx \ 3) * square.CellSize + 3, square.CellSize - 6, square.CellSize - 6))(0) >= 0)).ToArray()
             Assert.Equal({square.Given.Count(Function(boGiven) boGiven), 9}, cellsWithInk)
+
+            ' The dashed mark frames the selected item's first square while "Marque" is on.
+            Dim framed As Func(Of Bitmap, Boolean) = Function(page) Enumerable.Range(yTop, 3 * square.CellSize).Any(Function(y) page.GetPixel(ps.Left100Inch, y).ToArgb() <> Color.White.ToArgb())
+            Assert.True(framed(pages(0)))
+            frm.tsbMarkMaze.PerformClick()
+            Try
+                Assert.False(framed(preview()(0)))
+            Finally
+                frm.tsbMarkMaze.PerformClick()
+            End Try
         End Using
     End Sub
 
@@ -248,6 +317,37 @@ Public Class Form1Tests
             alignments.Add(ctrl.SelectionAlignment)
         Next
         Assert.Equal({HorizontalAlignment.Center, HorizontalAlignment.Left, HorizontalAlignment.Right}, alignments.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub CopiedSquaresStayOnTheClipboard()
+        Using frm As Form1 = OpenMainWindow()
+            For Each button As ToolStripButton In {frm.tsbExerciseMazeToClipboard, frm.tsbSolutionMazeToClipboard}
+                button.PerformClick()
+                Assert.True(Clipboard.ContainsImage())
+                ' Reading the image, as another program does, raises no error.
+                Assert.Null(Record.Exception(Function() Clipboard.GetImage()))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ToolbarKeepsEveryItemInARestoredWiderWindow()
+        Dim iWidth As Integer = MazeApp.Settings.Default.WindowSizeWidth
+        MazeApp.Settings.Default.WindowSizeWidth = 760
+        Try
+            ' Form1_Load restores the wider window before the page box has its number.
+            Using frm As Form1 = OpenMainWindow()
+                Dim strip As ToolStrip = CType(PrivateField(frm, "toolStrip1"), ToolStrip)
+                Assert.All(strip.Items.Cast(Of ToolStripItem)(), Sub(item) Assert.Equal(ToolStripItemPlacement.Main, item.Placement))
+                Dim pageBox As ToolStripTextBox = CType(PrivateField(frm, "tsTbxPreviewPage"), ToolStripTextBox)
+                frm.tsbPreviewPagePlus.PerformClick()
+                Assert.Equal("2", pageBox.Text)
+                Assert.InRange(pageBox.TextBox.Width, TextRenderer.MeasureText(pageBox.Text, pageBox.Font, Size.Empty, TextFormatFlags.NoPadding).Width, strip.Width)
+            End Using
+        Finally
+            MazeApp.Settings.Default.WindowSizeWidth = iWidth
+        End Try
     End Sub
 
 End Class
