@@ -86,7 +86,7 @@ Partial Public Class Form1
         cbxLabelLocation.DataSource = System.Enum.GetValues(GetType(ELabelLocation))
         tsbPreview.Checked = My.Settings.Preview
         If My.Settings.LastDir = String.Empty Then
-            My.Settings.LastDir = Application.ExecutablePath
+            My.Settings.LastDir = Application.StartupPath
         End If
         tsbMarkMaze.Checked = My.Settings.MarkCurrentMaze
         tsCbxZoomFactor.SelectedIndex = 0
@@ -994,6 +994,7 @@ Partial Public Class Form1
             _boPrintSolution = True
         End If
         brushLabel.Dispose()
+        rtfPrintCtrl.Dispose()
     End Sub
 
     Private Sub tsbPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPreview.Click
@@ -1112,6 +1113,7 @@ Partial Public Class Form1
     Private Sub tsbWho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbWho.Click
         Dim boxWho As New AboutBox1
         boxWho.ShowDialog(Me)
+        boxWho.Dispose()
     End Sub
 
 #End Region
