@@ -14,7 +14,7 @@ Public Class PageSetupData
     ''' Millimetres to hundredths of an inch, the unit .NET printing margins use: 1 mm = 100 / 25.4
     ''' ≈ 3.937.
     ''' </summary>
-    Private Const __dMMto100Inch As Double = 3.937007874015748
+    Private Const _dMMto100Inch As Double = 3.937007874015748
 
 #End Region
 
@@ -37,7 +37,7 @@ Public Class PageSetupData
     ''' </summary>
     Public ReadOnly Property Header100Inch() As Integer
         Get
-            Return CInt(_iHeader * __dMMto100Inch)
+            Return CInt(_iHeader * _dMMto100Inch)
         End Get
     End Property
 
@@ -56,7 +56,7 @@ Public Class PageSetupData
     End Property
     Public ReadOnly Property Footer100Inch() As Integer
         Get
-            Return CInt(_iFooter * __dMMto100Inch)
+            Return CInt(_iFooter * _dMMto100Inch)
         End Get
     End Property
 
@@ -78,7 +78,7 @@ Public Class PageSetupData
     ''' </summary>
     Public ReadOnly Property Left100Inch() As Integer
         Get
-            Return CInt(_iLeft * __dMMto100Inch)
+            Return CInt(_iLeft * _dMMto100Inch)
         End Get
     End Property
 
@@ -97,7 +97,7 @@ Public Class PageSetupData
     End Property
     Public ReadOnly Property Right100Inch() As Integer
         Get
-            Return CInt(_iRight * __dMMto100Inch)
+            Return CInt(_iRight * _dMMto100Inch)
         End Get
     End Property
 
@@ -116,7 +116,7 @@ Public Class PageSetupData
     End Property
     Public ReadOnly Property MazeTop100Inch() As Integer
         Get
-            Return CInt(_iMazeTop * __dMMto100Inch)
+            Return CInt(_iMazeTop * _dMMto100Inch)
         End Get
     End Property
 
@@ -135,7 +135,7 @@ Public Class PageSetupData
     End Property
     Public ReadOnly Property MazeVertical100Inch() As Integer
         Get
-            Return CInt(_iMazeVertical * __dMMto100Inch)
+            Return CInt(_iMazeVertical * _dMMto100Inch)
         End Get
     End Property
 
@@ -154,7 +154,7 @@ Public Class PageSetupData
     End Property
     Public ReadOnly Property MazeHorizontal100Inch() As Integer
         Get
-            Return CInt(_iMazeHorizontal * __dMMto100Inch)
+            Return CInt(_iMazeHorizontal * _dMMto100Inch)
         End Get
     End Property
 

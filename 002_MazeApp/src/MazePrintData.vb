@@ -21,9 +21,9 @@ Friend Class MazePrintData
     ''' One puzzle control with the draw settings, flags and label text to print it with; arguments
     ''' are stored unchanged.
     ''' </summary>
-    Public Sub New(ByVal mazeCtrl As MazeUserControl, ByVal drawData__1 As MazeControlDrawData, ByVal boMark As Boolean, ByVal boNewRow As Boolean, ByVal strLabel As String)
+    Public Sub New(ByVal mazeCtrl As MazeUserControl, ByVal mazeDrawData As MazeControlDrawData, ByVal boMark As Boolean, ByVal boNewRow As Boolean, ByVal strLabel As String)
         Control = mazeCtrl
-        DrawData = drawData__1
+        DrawData = mazeDrawData
         Mark = boMark
         NewRow = boNewRow
         Label = strLabel
