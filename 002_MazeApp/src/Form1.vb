@@ -179,7 +179,7 @@ Partial Public Class Form1
         pnlExerciseSolutionColor.BackColor = _currParam.ExerciseData.SolutionColor
 
         chbExerciseShowWalls.Checked = _currParam.ExerciseData.ShowWalls
-        nudExerciseWallWidth.Value = New Decimal(_currParam.ExerciseData.WallWidth)
+        nudExerciseWallWidth.Value = _currParam.ExerciseData.WallWidth
 
         chbSolutionShowCible.Checked = _currParam.SolutionData.ShowCible
         pnlSolutionCibleColor.BackColor = _currParam.SolutionData.CibleColor
@@ -191,7 +191,7 @@ Partial Public Class Form1
         pnlSolutionSolutionColor.BackColor = _currParam.SolutionData.SolutionColor
 
         chbSolutionShowWalls.Checked = _currParam.SolutionData.ShowWalls
-        nudSolutionWallWidth.Value = New Decimal(_currParam.SolutionData.WallWidth)
+        nudSolutionWallWidth.Value = _currParam.SolutionData.WallWidth
 
         _boInitilizing = False
     End Sub
@@ -441,8 +441,7 @@ Partial Public Class Form1
         If idx >= 0 Then
             ' List entries are the same MazeItemData objects as in MazeList, so edits through
             ' _currParam change the saved data directly.
-            Dim theMaze As MazeItemData = TryCast(lbxMaze.Items(idx), MazeItemData)
-            _currParam = theMaze
+            _currParam = TryCast(lbxMaze.Items(idx), MazeItemData)
             SetMazeGroupControls()
             ' The mark follows the selection, so the preview must be redrawn when marking is on.
             If My.Settings.MarkCurrentMaze Then
@@ -827,10 +826,10 @@ Partial Public Class Form1
         _strPrintTimeLong = String.Format("{0:T}", dtPrint)
         ' The controller tells preview from printing; Mono leaves ev.PrintAction at PrintToFile.
         If Not _prnDoc.PrintController.IsPreview Then
-            ' Identity stays in 1000..9999: the stored counter is incremented, taken modulo 10000
-            ' and raised to at least 1000. Example: 1234 gives 1235, 9999 gives 0 and then 1000.
+            ' Identity stays in 1000..9999: the stored counter plus one is taken modulo 10000 and
+            ' raised to at least 1000. Example: 1234 gives 1235, 9999 gives 0 and then 1000.
             ' The result is written back so the next printed job continues from it.
-            _iPrintIdentity = Math.Max(System.Threading.Interlocked.Increment(My.Settings.LastIdentity) Mod 10000, 1000)
+            _iPrintIdentity = Math.Max((My.Settings.LastIdentity + 1) Mod 10000, 1000)
             My.Settings.LastIdentity = _iPrintIdentity
         Else
             ' Preview uses a fixed identity so refreshing the preview never consumes identity
@@ -904,7 +903,7 @@ Partial Public Class Form1
         While (_iPrintCurrIdx < _listPrint.Count)
             ' Caps the iterations on one page so a layout that never advances stops with a message
             ' instead of hanging the print job.
-            loops = System.Threading.Interlocked.Increment(loops)
+            loops += 1
             If loops >= 5000 Then
                 theGraphics.DrawString("Impression annulée, Y'a un blème!", New Font("Arial", 22, FontStyle.Bold), Brushes.Red, 50, 50)
                 ev.HasMorePages = False
@@ -1000,7 +999,7 @@ Partial Public Class Form1
     Private Sub tsbPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPreview.Click
         ' Toggling the preview restarts it on page 1.
         printPreviewControl1.StartPage = 0
-        tsTbxPreviewPage.Text = ("1")
+        tsTbxPreviewPage.Text = "1"
 
         tsbPreview.Checked = Not tsbPreview.Checked
         My.Settings.Preview = tsbPreview.Checked

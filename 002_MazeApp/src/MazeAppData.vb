@@ -255,8 +255,7 @@ Public Class LabelData
     ''' </summary>
     Public Property FontXml() As XmlFont
         Get
-            Dim xmlFont As New XmlFont(_font.Name, _font.Size, _font.Style)
-            Return xmlFont
+            Return New XmlFont(_font.Name, _font.Size, _font.Style)
         End Get
         Set(ByVal value As XmlFont)
             _font = New Font(value.Family, value.Size, value.Style)
@@ -278,8 +277,7 @@ Public Class LabelData
     ''' </summary>
     Public Property ColorXml() As XmlColor
         Get
-            Dim xmlColor As New XmlColor(_color.A, _color.R, _color.G, _color.B)
-            Return xmlColor
+            Return New XmlColor(_color.A, _color.R, _color.G, _color.B)
         End Get
         Set(ByVal value As XmlColor)
             _color = Color.FromArgb(value.A, value.R, value.G, value.B)
