@@ -2,14 +2,14 @@
 # Builds both parts and runs all their tests under Mono, inside Xvfb where there is no display.
 set -uo pipefail
 cd "$(dirname "$0")"
-dotnet build 001_CarreControl/test -nologo -v q || exit 1
-dotnet build 002_MazeApp/test -nologo -v q || exit 1
+dotnet build CarreControl/test -nologo -v q || exit 1
+dotnet build MazeApp/test -nologo -v q || exit 1
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 display=(); [ -n "${DISPLAY:-}" ] || display=(xvfb-run -a)
 # MazeApp.Tests goes first: Mono reads an image back from its own clipboard only in the first
 # test assembly it loads.
 out=$("${display[@]}" mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-  002_MazeApp/test/bin/Debug/net48/MazeApp.Tests.dll 001_CarreControl/test/bin/Debug/net48/CarreControl.Tests.dll -parallel none 2>&1)
+  MazeApp/test/bin/Debug/net48/MazeApp.Tests.dll CarreControl/test/bin/Debug/net48/CarreControl.Tests.dll -parallel none 2>&1)
 status=$?
 echo "$out"
 # GRAND TOTAL: total, errors, failed, skipped
