@@ -531,14 +531,14 @@ Partial Public Class Form1
         If selIdx < lbxMaze.Items.Count() - 1 Then
             Dim theMaze As MazeItemData = TryCast(lbxMaze.Items(selIdx), MazeItemData)
             _boInitilizing = True
-            ' Moving down inserts after the next item and removes the original at selIdx, leaving
-            ' the item at selIdx + 1. Example: selIdx 1 inserts at 3, removes 1, and the item ends
-            ' at 2.
+            ' Moving down inserts after the next item and removes the original at selIdx before
+            ' selecting the item at selIdx + 1, so _currParam never points at a neighbour. Example:
+            ' selIdx 1 inserts at 3, removes 1, and the item ends at 2.
             lbxMaze.Items.Insert(selIdx + 2, theMaze)
             _mazeParam.MazeList.Insert(selIdx + 2, theMaze)
-            lbxMaze.SelectedIndex = selIdx + 2
             lbxMaze.Items.RemoveAt(selIdx)
             _mazeParam.MazeList.RemoveAt(selIdx)
+            lbxMaze.SelectedIndex = selIdx + 1
             HandleMazeListButtons()
             _boInitilizing = False
             ValueChanged(False)

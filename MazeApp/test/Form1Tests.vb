@@ -188,18 +188,22 @@ Public Class Form1Tests
     <Fact>
     Public Sub AfterADeleteThePanelEditsTheSelectedItem()
         Using frm As Form1 = OpenMainWindow()
-            DialogOf(AddressOf frm.btnMazeNew.PerformClick, Sub(dlg) dlg.AcceptButton.PerformClick())
-            DialogOf(AddressOf frm.btnMazeNew.PerformClick, Sub(dlg) dlg.AcceptButton.PerformClick())
-            ' Deleting the first item selects the next one, deleting the last the one before it.
-            For Each iDelete As Integer In {0, 1}
-                frm.lbxMaze.SelectedIndex = iDelete
-                frm.btnMazeDelete.PerformClick()
+            For iNew As Integer = 1 To 3
+                DialogOf(AddressOf frm.btnMazeNew.PerformClick, Sub(dlg) dlg.AcceptButton.PerformClick())
+            Next
+            ' Deleting the first item selects the next one, deleting the last the one before it, and
+            ' an item moved down stays selected at its new place. Example: Carré 1 2 3 4 becomes
+            ' 2 3 4, then 3 2 4, then 3 2.
+            For Each theStep As Tuple(Of Button, Integer) In {Tuple.Create(frm.btnMazeDelete, 0), Tuple.Create(frm.btnMazeDown, 0), Tuple.Create(frm.btnMazeDelete, 2)}
+                frm.lbxMaze.SelectedIndex = theStep.Item2
+                theStep.Item1.PerformClick()
                 Dim selected As MazeItemData = CType(frm.lbxMaze.SelectedItem, MazeItemData)
                 Assert.Equal("Carré 2", selected.Name)
                 Assert.Equal(selected.Count, CInt(frm.nudMazeCount.Value))
                 frm.nudMazeCount.Value += 1
                 Assert.Equal(CInt(frm.nudMazeCount.Value), selected.MazeControls.Count)
             Next
+            Assert.Equal({"Carré 3", "Carré 2"}, CType(PrivateField(frm, "_mazeParam"), MazeAppData).MazeList.Select(Function(item) item.Name))
         End Using
     End Sub
 
